@@ -1,0 +1,61 @@
+Imports Telerik.WinControls.RichTextBox
+Imports Telerik.WinControls.RichTextBox.FileFormats.Html
+Imports Telerik.WinControls.RichTextBox.Model
+Imports Telerik.WinControls.RichTextBox.FileFormats
+Imports Telerik.WinControls.RichTextBox.FileFormats.Xaml
+Imports Telerik.WinControls.RichTextBox.FileFormats.OpenXml
+Imports Telerik.WinControls.RichTextBox.FileFormats.OpenXml.Docx
+Imports Telerik.WinControls.RichTextBox.FileFormats.Rtf
+Imports Telerik.WinControls.RichTextBox.FileFormats.Csv
+Imports Telerik.WinControls.UI
+Imports System.IO
+
+Public Class Noter
+    Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
+        With MainBrowser
+            Dim provieder As XamlFormatProvider = New XamlFormatProvider()
+
+            .NewTab()
+            CType(.WebPages.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText = provieder.Export(RadRichTextBox1.Document)
+        End With
+    End Sub
+
+    Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
+        Try
+            Dim document As RadDocument = Nothing
+            Dim provider As New DocxFormatProvider()
+            Dim dialog As New SaveFileDialog()
+            dialog = S
+            Dim drResult As DialogResult = dialog.ShowDialog()
+
+            If drResult = System.Windows.Forms.DialogResult.OK Then
+                Using output As Stream = dialog.OpenFile()
+                    provider.Export(RadRichTextBox1.Document, output)
+                End Using
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub ButtonItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem2.Click
+        Try
+            Dim document As RadDocument = Nothing
+            Dim provider As New DocxFormatProvider()
+            Dim dialog As New OpenFileDialog()
+            dialog = O
+            Dim drResult As DialogResult = dialog.ShowDialog()
+
+            If drResult = Windows.Forms.DialogResult.OK Then
+                Using input As FileStream = New FileStream(O.FileName, FileMode.Open)
+                    document = provider.Import(input)
+                    RadRichTextBox1.Document = document
+                End Using
+            End If
+        Catch
+        End Try
+    End Sub
+
+    Private Sub ButtonItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem5.Click
+        Me.RadSpellChecker1.Check(Me.RadRichTextBox1)
+    End Sub
+End Class

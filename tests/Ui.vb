@@ -1,0 +1,51 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test on one thread with a message loop, as the program's forms need, and starts each
+''' from a fresh set of forms.
+''' </summary>
+Friend Module Ui
+    Private Pump As Control
+
+    Public Sub Run(body As Action)
+        If Pump Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim loopThread As New Thread(Sub()
+                                             Pump = New Control()
+                                             Pump.CreateControl()
+                                             Dim handle = Pump.Handle
+                                             ready.Set()
+                                             Application.Run()
+                                         End Sub) With {.IsBackground = True}
+            loopThread.SetApartmentState(ApartmentState.STA)
+            loopThread.Start()
+            ready.WaitOne()
+        End If
+        Dim failure As Exception = Nothing
+        Pump.Invoke(Sub()
+                        Try
+                            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                            body()
+                        Catch ex As Exception
+                            failure = ex
+                        Finally
+                            For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+                                form.Dispose()
+                            Next
+                        End Try
+                    End Sub)
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
+        Dim limit = DateTime.Now.AddSeconds(seconds)
+        Do Until condition()
+            If DateTime.Now > limit Then Throw New TimeoutException()
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+End Module

@@ -103,6 +103,12 @@ Public Class SplitBrowser
     Public Function ShowNoter()
         Dim D As New RadPageViewPage
         Dim DL As New Noter
+
+        D.Controls.Add(DL)
+        DL.Dock = DockStyle.Fill
+        D.Text = "Noter"
+        WebPages1.Pages.Add(D)
+        WebPages1.SelectedPage = D
     End Function
 
     Public Function IsConnected() As Boolean
@@ -461,7 +467,7 @@ Public Class SplitBrowser
     ''' Saves window geometry for the next start. A missing temp folder only raises into the empty
     ''' Catch.
     ''' </summary>
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.WindowState = Me.WindowState
         My.Settings.WindowStartPos = Me.StartPosition
         My.Settings.WindowLocation = Me.Location
@@ -586,11 +592,11 @@ Public Class SplitBrowser
     End Sub
 
     Private Sub BackToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackToolStripMenuItem.Click
-
+        If CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).CanGoBack Then CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).GoBack()
     End Sub
 
     Private Sub ForwardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForwardToolStripMenuItem.Click
-
+        If CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).CanGoForward Then CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).GoForward()
     End Sub
 
     Private Sub InspectElementToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InspectElementToolStripMenuItem.Click
@@ -598,11 +604,12 @@ Public Class SplitBrowser
     End Sub
 
     Private Sub StopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StopToolStripMenuItem.Click
-
+        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).Stop()
     End Sub
 
     Private Sub RefreshToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
-
+        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).Refresh()
     End Sub
 
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click

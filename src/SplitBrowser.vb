@@ -156,6 +156,8 @@ Public Class SplitBrowser
             Menu = CMSNormal
         End If
 
+        ' Mono's Show leaves the menu's SourceControl empty, so the menu keeps its browser in Tag.
+        Menu.Tag = sender
         Menu.Show(CType(sender, WebKit.WebKitBrowser), e.Location)
     End Sub
 
@@ -592,11 +594,11 @@ Public Class SplitBrowser
     End Sub
 
     Private Sub BackToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackToolStripMenuItem.Click
-        If CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).CanGoBack Then CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).GoBack()
+        If CType(CMSNormal.Tag, WebKit.WebKitBrowser).CanGoBack Then CType(CMSNormal.Tag, WebKit.WebKitBrowser).GoBack()
     End Sub
 
     Private Sub ForwardToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ForwardToolStripMenuItem.Click
-        If CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).CanGoForward Then CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).GoForward()
+        If CType(CMSNormal.Tag, WebKit.WebKitBrowser).CanGoForward Then CType(CMSNormal.Tag, WebKit.WebKitBrowser).GoForward()
     End Sub
 
     Private Sub InspectElementToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InspectElementToolStripMenuItem.Click
@@ -604,12 +606,12 @@ Public Class SplitBrowser
     End Sub
 
     Private Sub StopToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StopToolStripMenuItem.Click
-        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).Stop()
+        CType(CMSNormal.Tag, WebKit.WebKitBrowser).Stop()
     End Sub
 
     Private Sub RefreshToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
-        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
-        CType(CMSNormal.SourceControl, WebKit.WebKitBrowser).Refresh()
+        CType(CMSNormal.Tag, WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+        CType(CMSNormal.Tag, WebKit.WebKitBrowser).Refresh()
     End Sub
 
     Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click

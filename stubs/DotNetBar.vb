@@ -260,6 +260,7 @@ Namespace DevComponents.DotNetBar
         Inherits BaseItem
 
         Private ReadOnly Caption As New Label() With {.Dock = DockStyle.Left, .TextAlign = ContentAlignment.MiddleLeft}
+        Private _labelWidth As Integer
         Private ReadOnly Track As New TrackBar() With {.Dock = DockStyle.Fill, .AutoSize = False, .TickStyle = TickStyle.None}
         Private ReadOnly Panel As New Panel() With {.Size = New Size(200, 30)}
 
@@ -271,6 +272,7 @@ Namespace DevComponents.DotNetBar
             Panel.Controls.Add(Track)
             Panel.Controls.Add(Caption)
             AddHandler Track.ValueChanged, Sub(sender, e) RaiseEvent ValueChanged(Me, e)
+            AddHandler Caption.FontChanged, Sub() FitLabel()
         End Sub
 
         Public Property Text As String
@@ -279,17 +281,24 @@ Namespace DevComponents.DotNetBar
             End Get
             Set(value As String)
                 Caption.Text = value
+                FitLabel()
             End Set
         End Property
 
+        ' The label is at least this wide, and as wide as its text.
         Public Property LabelWidth As Integer
             Get
-                Return Caption.Width
+                Return _labelWidth
             End Get
             Set(value As Integer)
-                Caption.Width = value
+                _labelWidth = value
+                FitLabel()
             End Set
         End Property
+
+        Private Sub FitLabel()
+            Caption.Width = Math.Max(_labelWidth, TextRenderer.MeasureText(Caption.Text, Caption.Font).Width + 6)
+        End Sub
 
         Public Property Maximum As Integer
             Get

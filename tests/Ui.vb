@@ -25,7 +25,7 @@ Friend Module Ui
             ready.WaitOne()
         End If
         Dim failure As Exception = Nothing
-        Pump.Invoke(Sub()
+        Dim finished = Pump.BeginInvoke(Sub()
                         Try
                             SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                             body()
@@ -35,8 +35,12 @@ Friend Module Ui
                             For Each form In Application.OpenForms.Cast(Of Form)().ToList()
                                 form.Dispose()
                             Next
+                            For Each defaultForm In GetType(Light.My.MyProject.MyForms).GetProperties()
+                                defaultForm.SetValue(Light.My.MyProject.Forms, Nothing)
+                            Next
                         End Try
                     End Sub)
+        If Not finished.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The forms' thread is stuck.")
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 

@@ -13,6 +13,11 @@ Partial Friend Class MyApplication
     Private Sub MyApplication_Startup(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
         Control.CheckForIllegalCrossThreadCalls = False
         BarUtilities.UseTextRenderer = True
+        ' Mono's Visual Basic runtime never raises NetworkAvailabilityChanged, so System.Net's event is
+        ' handed on to it, on the main window's thread.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            AddHandler Net.NetworkInformation.NetworkChange.NetworkAvailabilityChanged, Sub(s, a) My.Forms.MainBrowser.BeginInvoke(Sub() MyApplication_NetworkAvailabilityChanged(s, New Devices.NetworkAvailableEventArgs(a.IsAvailable)))
+        End If
     End Sub
 
     Private Sub MyApplication_UnhandledException(sender As Object, e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException

@@ -158,28 +158,22 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("6.2.0.0")> _
-        Public Property VerCurrent() As Global.System.String
+        Public ReadOnly Property VerCurrent() As Global.System.String
             Get
                 Return CType(Me("VerCurrent"), Global.System.String)
             End Get
-            Set(value As Global.System.String)
-                Me("VerCurrent") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("http://site.example/version")> _
-        Public Property UpdateAddress() As Global.System.String
+        Public ReadOnly Property UpdateAddress() As Global.System.String
             Get
                 Return CType(Me("UpdateAddress"), Global.System.String)
             End Get
-            Set(value As Global.System.String)
-                Me("UpdateAddress") = value
-            End Set
         End Property
     End Class
 End Namespace

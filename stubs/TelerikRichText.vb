@@ -102,7 +102,7 @@ Namespace Telerik.WinControls.UI
             Dim unknown = Regex.Matches(box.Text, "[\p{L}']+").Cast(Of Match)().Select(Function(m) m.Value.Trim("'"c)).
                 Where(Function(word) word <> "" AndAlso Not Words.Value.Check(word)).Distinct().ToList()
             Dim report = If(unknown.Count = 0, "No spelling mistakes were found.",
-                String.Join(vbCrLf, unknown.Select(Function(word) word & ": " & String.Join(", ", Words.Value.Suggest(word).Take(5)))))
+                String.Join(vbCrLf, unknown.Select(Function(word) word & ": " & String.Join(", ", Words.Value.Suggest(word)))))
             MessageBox.Show(report, "Spell check")
         End Sub
     End Class

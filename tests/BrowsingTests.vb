@@ -6,12 +6,6 @@ Imports WebKit
 ''' Jobs 6 to 16: browsing in the split screen, opened from the main window as the user opens it.
 ''' </summary>
 Public Class BrowsingTests
-    Private Shared Function Split() As SplitBrowser
-        Light.My.MyProject.Forms.MainBrowser.Show()
-        Light.My.MyProject.Forms.MainBrowser.btnSplit.RaiseClick()
-        Return Light.My.MyProject.Forms.SplitBrowser
-    End Function
-
     Private Shared Function Browser(view As RadPageView) As WebKitBrowser
         Return CType(view.SelectedPage.Controls(0), WebKitBrowser)
     End Function
@@ -22,10 +16,16 @@ Public Class BrowsingTests
         Ui.WaitFor(Function() split.WebPages2.SelectedPage.Text = title)
     End Sub
 
+    ''' <summary>Loads the address in the left pane, where the main window's tabs went.</summary>
+    Private Shared Sub Load(left As WebKitBrowser, address As String, title As String)
+        left.Navigate(address)
+        Ui.WaitFor(Function() left.DocumentTitle = title)
+    End Sub
+
     <Fact>
     Public Sub NewTabsOpenInEachPane()
         Ui.Run(Sub()
-                   Dim split = BrowsingTests.Split()
+                   Dim split = Ui.Split()
                    split.ButtonItem1.RaiseClick()
                    split.btnNewTab.RaiseClick()
                    Assert.Equal(2, split.WebPages1.Pages.Count)
@@ -40,7 +40,7 @@ Public Class BrowsingTests
         Using server As New WebServer()
             Dim address = server.Add("/a.html", "text/html", WebServer.Page("Page A"))
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        User.Type(split.txtURL, address.Substring("http://".Length), Keys.Enter)
                        Assert.Equal("Getting data from " & address, split.RadProgressBarElement1.Text)
                        Assert.True(split.RadProgressBarElement1.Visible)
@@ -56,7 +56,7 @@ Public Class BrowsingTests
     <Fact>
     Public Sub SearchLoadsTheEscapedTextAndIgnoresNoText()
         Ui.Run(Sub()
-                   Dim split = BrowsingTests.Split()
+                   Dim split = Ui.Split()
                    User.Type(split.txtSearch, "", Keys.Enter)
                    Assert.False(split.RadProgressBarElement1.Visible)
                    User.Type(split.txtSearch, "a b&c", Keys.Enter)
@@ -70,7 +70,7 @@ Public Class BrowsingTests
             Dim a = server.Add("/a.html", "text/html", WebServer.Page("Page A"))
             Dim b = server.Add("/b.html", "text/html", WebServer.Page("Page B"))
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        Go(split, a, "Page A")
                        Go(split, b, "Page B")
                        split.btnBack.RaiseClick()
@@ -85,10 +85,8 @@ Public Class BrowsingTests
                        Ui.WaitFor(Function() Browser(split.WebPages2).Url.AbsoluteUri = b)
 
                        Dim left = Browser(split.WebPages1)
-                       left.Navigate(a)
-                       Ui.WaitFor(Function() left.DocumentTitle = "Page A")
-                       left.Navigate(b)
-                       Ui.WaitFor(Function() left.DocumentTitle = "Page B")
+                       Load(left, a, "Page A")
+                       Load(left, b, "Page B")
                        split.ButtonItem4.RaiseClick()
                        Ui.WaitFor(Function() left.DocumentTitle = "Page A")
                        split.ButtonItem6.RaiseClick()
@@ -101,9 +99,8 @@ Public Class BrowsingTests
     Public Sub RefreshLoadsAgainAndStopLeavesABlankPage()
         Using server As New WebServer()
             Dim a = server.Add("/a.html", "text/html", WebServer.Page("Page A"))
-            Dim slow = server.Add("/slow/a.html", "text/html", WebServer.Page("Slow"))
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        Dim right = Browser(split.WebPages2)
                        Go(split, a, "Page A")
                        split.btnRefresh.RaiseClick()
@@ -112,19 +109,20 @@ Public Class BrowsingTests
                        split.RefreshToolStripMenuItem.PerformClick()
                        Ui.WaitFor(Function() server.Requests.Count = 3 AndAlso Not right.IsBusy)
 
-                       User.Type(split.txtURL, slow, Keys.Enter)
+                       server.Hold = True
+                       User.Type(split.txtURL, a, Keys.Enter)
                        split.btnRefresh.RaiseClick()
                        Ui.WaitFor(Function() right.Url.AbsoluteUri = "about:blank")
                        Assert.Equal("", right.DocumentText)
 
-                       User.Type(split.txtURL, slow, Keys.Enter)
+                       User.Type(split.txtURL, a, Keys.Enter)
                        User.RightClick(right)
                        split.StopToolStripMenuItem.PerformClick()
                        Ui.WaitFor(Function() right.Url.AbsoluteUri = "about:blank")
 
+                       server.Hold = False
                        Dim left = Browser(split.WebPages1)
-                       left.Navigate(a)
-                       Ui.WaitFor(Function() left.DocumentTitle = "Page A")
+                       Load(left, a, "Page A")
                        split.ButtonItem7.RaiseClick()
                        Ui.WaitFor(Function() server.Requests.Count = 6)
                    End Sub)
@@ -134,7 +132,7 @@ Public Class BrowsingTests
     <Fact>
     Public Sub ZoomFollowsEachPanesSlider()
         Ui.Run(Sub()
-                   Dim split = BrowsingTests.Split()
+                   Dim split = Ui.Split()
                    User.Slide(split.SliderItem1, 20)
                    User.Slide(split.SliderItem2, 30)
                    Assert.Equal(20, Browser(split.WebPages2).PageZoom)
@@ -149,7 +147,7 @@ Public Class BrowsingTests
             Dim rightFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".html")
             Dim leftFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".html")
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        Go(split, a, "Page A")
                        User.ChooseFile(split.S, rightFile)
                        split.btnSavePage.RaiseClick()
@@ -165,7 +163,7 @@ Public Class BrowsingTests
     Public Sub FailedLoadsShowTheBuiltInPages()
         Using server As New WebServer()
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        Dim right = Browser(split.WebPages2)
                        User.Type(split.txtURL, "http://127.0.0.1:" & server.Port & "/missing.html", Keys.Enter)
                        Ui.WaitFor(Function() right.DocumentText = Light.My.Resources.NGNoPage)
@@ -183,7 +181,7 @@ Public Class BrowsingTests
         Using server As New WebServer()
             Dim a = server.Add("/a.html", "text/html", WebServer.Page("Page A"))
             Ui.Run(Sub()
-                       Dim split = BrowsingTests.Split()
+                       Dim split = Ui.Split()
                        Dim first = split.WebPages2.SelectedPage
                        Go(split, a, "Page A")
                        User.Slide(split.SliderItem1, 10)
@@ -201,7 +199,7 @@ Public Class BrowsingTests
     <Fact>
     Public Sub ClosingATabRemovesItAndItsBrowser()
         Ui.Run(Sub()
-                   Dim split = BrowsingTests.Split()
+                   Dim split = Ui.Split()
                    split.btnNewTab.RaiseClick()
                    Dim page = split.WebPages2.SelectedPage
                    User.ClosePage(page)
@@ -213,7 +211,7 @@ Public Class BrowsingTests
     <Fact>
     Public Sub ARightClickShowsTheMenuForThatBrowser()
         Ui.Run(Sub()
-                   Dim split = BrowsingTests.Split()
+                   Dim split = Ui.Split()
                    User.RightClick(Browser(split.WebPages2))
                    Assert.True(split.CMSNormal.Visible)
                    Assert.Same(Browser(split.WebPages2), split.CMSNormal.Tag)

@@ -5,8 +5,8 @@ Imports System.Text
 Imports System.Threading
 
 ''' <summary>
-''' A web server on this machine: each path answers with its content type and body; /slow/ paths
-''' answer after five seconds, other paths 404. It also answers requests sent to it as a proxy.
+''' A web server on this machine: each path answers with its content type and body, after five
+''' seconds while Hold is set; other paths 404. It also answers requests sent to it as a proxy.
 ''' </summary>
 Friend Class WebServer
     Implements IDisposable
@@ -15,6 +15,7 @@ Friend Class WebServer
     Private ReadOnly Pages As New Dictionary(Of String, Tuple(Of String, Byte()))
     Public ReadOnly Requests As New ConcurrentQueue(Of String)
     Public ReadOnly Port As Integer
+    Public Hold As Boolean
 
     Public Sub New()
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -46,7 +47,7 @@ Friend Class WebServer
             ThreadPool.QueueUserWorkItem(Sub()
                                              Dim path = context.Request.Url.AbsolutePath
                                              Requests.Enqueue(path & " " & context.Request.UserAgent)
-                                             If path.StartsWith("/slow/") Then Thread.Sleep(5000)
+                                             If Hold Then Thread.Sleep(5000)
                                              Dim found As Tuple(Of String, Byte()) = Nothing
                                              If Pages.TryGetValue(path, found) Then
                                                  context.Response.ContentType = found.Item1

@@ -44,6 +44,13 @@ Friend Module Ui
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>Opens the split screen from the main window, as the user does.</summary>
+    Public Function Split() As SplitBrowser
+        Light.My.MyProject.Forms.MainBrowser.Show()
+        Light.My.MyProject.Forms.MainBrowser.btnSplit.RaiseClick()
+        Return Light.My.MyProject.Forms.SplitBrowser
+    End Function
+
     Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
         Dim limit = DateTime.Now.AddSeconds(seconds)
         Do Until condition()

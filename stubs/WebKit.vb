@@ -125,6 +125,7 @@ Namespace WebKit
         Public Event DangerousSiteDetected As EventHandler
 
         Public Sub New()
+            View.ContextMenu = Nothing
             View.ContextMenuStrip = New ContextMenuStrip()
             AddHandler View.ContextMenuStrip.Opening, Sub(sender, e) e.Cancel = True
             AddHandler View.MouseUp, Sub(sender, e)

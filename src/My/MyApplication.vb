@@ -16,7 +16,7 @@ Partial Friend Class MyApplication
         ' Mono's Visual Basic runtime never raises NetworkAvailabilityChanged, so System.Net's event is
         ' handed on to it, on the main window's thread.
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
-            AddHandler Net.NetworkInformation.NetworkChange.NetworkAvailabilityChanged, Sub(s, a) My.Forms.MainBrowser.BeginInvoke(Sub() MyApplication_NetworkAvailabilityChanged(s, New Devices.NetworkAvailableEventArgs(a.IsAvailable)))
+            AddHandler Net.NetworkInformation.NetworkChange.NetworkAvailabilityChanged, Sub(s, a) MainForm.BeginInvoke(Sub() MyApplication_NetworkAvailabilityChanged(s, New Devices.NetworkAvailableEventArgs(a.IsAvailable)))
         End If
     End Sub
 

@@ -193,7 +193,8 @@ Namespace WebKit
             End If
         End Sub
 
-        Public Overrides Sub Refresh()
+        ' Reloads the page. Shadows, so that Windows Forms' own Refresh (a repaint) stays a repaint.
+        Public Shadows Sub Refresh()
             If Position >= 0 Then Load(History(Position).AbsoluteUri, False)
         End Sub
 
@@ -204,6 +205,8 @@ Namespace WebKit
         Public Sub SetPageZoom(zoom As Single)
             _PageZoom = zoom
             View.Font = New Font(Font.FontFamily, 9 * Math.Max(zoom, 0.1F))
+            ' Mono's text box takes the height of one line of the new font: dock it again.
+            PerformLayout()
         End Sub
 
         Public Function GetFavicon() As Bitmap

@@ -11,6 +11,11 @@ Public Class MainBrowser
 
         aTab.Controls.Add(theBrowser)
         theBrowser.Dock = DockStyle.Fill
+        theBrowser.UseDefaultContextMenu = False
+        theBrowser.UseCustomContextMenu = True
+        ' SplitBrowser's menu, asked of its form when the menu is wanted, not when the tab is made.
+        AddHandler theBrowser.CustomContextMenuManager.ShowContextMenu, Sub(sender, e) SplitBrowser.ContextShow(sender, e)
+        AddHandler theBrowser.DocumentTitleChanged, Sub(sender, e) aTab.Text = theBrowser.DocumentTitle
         theBrowser.UserAgent = My.Settings.SUserAgent
         theBrowser.DocumentText = My.Resources.NGTab
         aTab.Text = "New Tab"

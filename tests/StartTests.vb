@@ -14,15 +14,24 @@ Public Class StartTests
     End Property
 
     <Fact>
-    Public Sub MainWindowOpensWithTheNewTabPage()
-        Ui.Run(Sub()
-                   Light.My.MySettings.Default.SHomePage = ""
-                   Forms.MainBrowser.Show()
-                   Dim pages = Forms.MainBrowser.WebPages
-                   Assert.Equal(1, pages.Pages.Count)
-                   Assert.Equal("New Tab", pages.SelectedPage.Text)
-                   Assert.Equal(Light.My.Resources.NGTab, CType(pages.SelectedPage.Controls(0), WebKit.WebKitBrowser).DocumentText)
-               End Sub)
+    Public Sub MainWindowOpensWithTheNewTabPageWhoseTabTakesTheTitleAndShowsTheMenu()
+        Using server As New WebServer()
+            Ui.Run(Sub()
+                       Light.My.MySettings.Default.SHomePage = ""
+                       Forms.MainBrowser.Show()
+                       Dim pages = Forms.MainBrowser.WebPages
+                       Dim browser = CType(pages.SelectedPage.Controls(0), WebKit.WebKitBrowser)
+                       Assert.Equal(1, pages.Pages.Count)
+                       Assert.Equal("New Tab", pages.SelectedPage.Text)
+                       Assert.Equal(Light.My.Resources.NGTab, browser.DocumentText)
+
+                       browser.Navigate(server.Add("/a.html", "text/html", WebServer.Page("Page A")))
+                       Ui.WaitFor(Function() pages.SelectedPage.Text = "Page A")
+                       User.RightClick(browser)
+                       Assert.True(Forms.SplitBrowser.CMSNormal.Visible)
+                       Assert.Same(browser, Forms.SplitBrowser.CMSNormal.Tag)
+                   End Sub)
+        End Using
     End Sub
 
     <Fact>

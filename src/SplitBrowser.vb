@@ -353,9 +353,8 @@ Public Class SplitBrowser
 
     Private Sub btnSavePage1_Click(sender As Object, e As EventArgs) Handles ButtonItem8.Click
         Try
-            ' If the dialog is cancelled before any file is chosen, FileName is empty and
-            ' WriteAllText throws into the Catch. False overwrites rather than appends.
-            S.ShowDialog()
+            ' A cancelled dialog writes nothing. False overwrites rather than appends.
+            If S.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             My.Computer.FileSystem.WriteAllText(S.FileName, CType(WebPages1.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText, False)
         Catch
 
@@ -438,9 +437,9 @@ Public Class SplitBrowser
 
     Private Sub btnSavePage_Click(sender As Object, e As EventArgs) Handles btnSavePage.Click
         Try
-            ' Same rules as the left-pane save: an empty FileName throws into the Catch, and an
-            ' existing file is overwritten.
-            S.ShowDialog()
+            ' Same rules as the left-pane save: a cancelled dialog writes nothing, and an existing
+            ' file is overwritten.
+            If S.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             My.Computer.FileSystem.WriteAllText(S.FileName, CType(WebPages2.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText, False)
         Catch
 
@@ -491,7 +490,7 @@ Public Class SplitBrowser
 
         ' MainBrowser's tab pages are added to the left pane, so existing tabs carry over into
         ' split view.
-        For Each fromForm In MainBrowser.WebPages.Pages
+        For Each fromForm In MainBrowser.WebPages.Pages.ToList()
             WebPages1.Pages.Add(fromForm)
         Next
         RadMessageBox.ThemeName = "Windows8"
@@ -553,8 +552,7 @@ Public Class SplitBrowser
 
     ''' <summary>
     ''' Both panes share this handler. It rebuilds the caption, address, stop/refresh state and zoom
-    ''' from the newly selected browser. The zoom is always written to SliderItem1, whichever pane
-    ''' changed.
+    ''' from the newly selected browser. The zoom goes to the slider of the pane that changed.
     ''' </summary>
     Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs) Handles WebPages1.SelectedPageChanged, WebPages2.SelectedPageChanged
 
@@ -582,7 +580,11 @@ Public Class SplitBrowser
 
             End If
             ' PageZoom is rounded to an integer to fit the slider.
-            SliderItem1.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
+            If sender Is WebPages1 Then
+                SliderItem2.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
+            Else
+                SliderItem1.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
+            End If
         Catch
             txtURL.Text = ""
         End Try

@@ -91,10 +91,11 @@ Namespace Telerik.WinControls.UI
     End Class
 
     ''' <summary>
-    ''' The pages of a view. Walking them walks a copy, so that a page can move to another view
-    ''' on the way.
+    ''' The pages of a view.
     ''' </summary>
     Public Class RadPageViewPageCollection
+        Implements IEnumerable(Of RadPageViewPage)
+
         Private ReadOnly View As RadPageView
         Friend ReadOnly List As New List(Of RadPageViewPage)
 
@@ -108,8 +109,12 @@ Namespace Telerik.WinControls.UI
             End Get
         End Property
 
-        Public Function GetEnumerator() As List(Of RadPageViewPage).Enumerator
-            Return List.ToList().GetEnumerator()
+        Public Function GetEnumerator() As IEnumerator(Of RadPageViewPage) Implements IEnumerable(Of RadPageViewPage).GetEnumerator
+            Return List.GetEnumerator()
+        End Function
+
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
         End Function
 
         ' A page that belongs to another view leaves it. The first page is selected.

@@ -153,6 +153,8 @@ Public Class BrowsingTests
                        split.btnSavePage.RaiseClick()
                        User.ChooseFile(split.S, leftFile)
                        split.ButtonItem8.RaiseClick()
+                       User.ChooseFile(split.S, Nothing)
+                       split.btnSavePage.RaiseClick()
                    End Sub)
             Assert.Equal(WebServer.Page("Page A"), File.ReadAllText(rightFile))
             Assert.Equal(Light.My.Resources.NGTab, File.ReadAllText(leftFile))

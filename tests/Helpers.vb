@@ -138,12 +138,15 @@ Friend Module User
         Return Function() said
     End Function
 
-    ''' <summary>Answers a file dialog: types the file name and presses its Open or Save button.</summary>
+    ''' <summary>
+    ''' Answers a file dialog: types the file name and presses its Open or Save button, or presses
+    ''' Cancel when the name is Nothing.
+    ''' </summary>
     Public Sub ChooseFile(dialog As FileDialog, file As String)
         Dim name = Inner(Of ComboBox)(dialog, "fileNameComboBox")
         WhenOpen(Function(f) f Is name.FindForm(), Sub(form)
                                                        name.Text = file
-                                                       Click(Inner(Of Button)(dialog, "openSaveButton"))
+                                                       Click(Inner(Of Button)(dialog, If(file Is Nothing, "cancelButton", "openSaveButton")))
                                                    End Sub)
     End Sub
 End Module

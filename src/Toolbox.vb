@@ -19,8 +19,9 @@ Public Class Toolbox
     End Sub
 
     Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs) Handles RadPageView1.SelectedPageChanged
-        ' The worker is started only when the About page has focus after the page changes.
-        If RadPageViewPage5.Focused = True Then
+        ' The worker is started only when the About page has focus after the page changes, and
+        ' not again while a check is still running.
+        If RadPageViewPage5.Focused = True AndAlso Not MainBrowser.W.IsBusy Then
             MainBrowser.W.RunWorkerAsync()
         End If
     End Sub
@@ -74,7 +75,7 @@ Public Class Toolbox
     Private Sub txtUserAgent_TextChanged(sender As Object, e As EventArgs) Handles txtUserAgent.TextChanged
         ' Index 0 is stored only when the text matches this exact string, built from the current
         ' OS version. Any other text, presets and hand edits alike, stores index 1.
-        If txtUserAgent.Text = "Mozilla/5.0 (Windows " + My.Computer.Info.OSVersion + ") AppleWebKit/7534.57.2.4 (KHTML, like Gecko) Light/6.1.2207.0 Chrome/27.0" Then
+        If txtUserAgent.Text = "Mozilla/5.0 (Windows " + My.Computer.Info.OSVersion + ") AppleWebKit/7534.57.2.4 (KHTML, like Gecko) Light/6.1.6572.0 Chrome/27.0" Then
             My.Settings.SUserAgent = txtUserAgent.Text
             My.Settings.SUserAgentIndex = 0
         Else

@@ -54,11 +54,10 @@ Public Class OptionsTests
             Dim settings = Light.My.MySettings.Default
             Ui.Run(Sub()
                        Forms.Toolbox.Show()
-                       Dim builtIn = "Mozilla/5.0 (Windows " & New Devices.ComputerInfo().OSVersion & ") AppleWebKit/7534.57.2.4 (KHTML, like Gecko) Light/6.1.2207.0 Chrome/27.0"
-                       Forms.Toolbox.txtUserAgent.Text = builtIn
-                       Assert.Equal(0, settings.SUserAgentIndex)
-                       Forms.Toolbox.uaLight.PerformClick()
+                       Forms.Toolbox.txtUserAgent.Text = "Typed first"
                        Assert.Equal(1, settings.SUserAgentIndex)
+                       Forms.Toolbox.uaLight.PerformClick()
+                       Assert.Equal(0, settings.SUserAgentIndex)
                        Forms.Toolbox.uaFirefox.PerformClick()
                        Assert.Equal("Mozilla/5.0 (Macintosh; Intel Mac OS X 10.8; rv:24.0) Gecko/20100101 Firefox/24.0", settings.SUserAgent)
                        Forms.Toolbox.Close()
@@ -98,6 +97,10 @@ Public Class OptionsTests
             Ui.Run(Sub()
                        Dim options = Forms.Toolbox
                        options.Show()
+                       ' Selected again while the first check still runs.
+                       For Each page In {options.RadPageViewPage5, options.RadPageViewPage1, options.RadPageViewPage5}
+                           options.RadPageView1.SelectedPage = page
+                       Next
                        For Each version In {"6.1.0.0", "9.0.0.0"}
                            server.Add("/version", "text/plain", version)
                            options.RadPageView1.SelectedPage = options.RadPageViewPage1

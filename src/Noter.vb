@@ -13,7 +13,7 @@ Imports System.IO
 Public Class Noter
     Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
         With MainBrowser
-            Dim provieder As XamlFormatProvider = New XamlFormatProvider()
+            Dim provieder As HtmlFormatProvider = New HtmlFormatProvider()
 
             .NewTab()
             CType(.WebPages.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText = provieder.Export(RadRichTextBox1.Document)
@@ -33,7 +33,8 @@ Public Class Noter
                     provider.Export(RadRichTextBox1.Document, output)
                 End Using
             End If
-        Catch
+        Catch ex As Exception
+            Telerik.WinControls.RadMessageBox.Show(ex.Message, "Light", MessageBoxButtons.OK, Telerik.WinControls.RadMessageIcon.Error)
         End Try
     End Sub
 
@@ -46,12 +47,13 @@ Public Class Noter
             Dim drResult As DialogResult = dialog.ShowDialog()
 
             If drResult = Windows.Forms.DialogResult.OK Then
-                Using input As FileStream = New FileStream(O.FileName, FileMode.Open)
+                Using input As FileStream = New FileStream(O.FileName, FileMode.Open, FileAccess.Read)
                     document = provider.Import(input)
                     RadRichTextBox1.Document = document
                 End Using
             End If
-        Catch
+        Catch ex As Exception
+            Telerik.WinControls.RadMessageBox.Show(ex.Message, "Light", MessageBoxButtons.OK, Telerik.WinControls.RadMessageIcon.Error)
         End Try
     End Sub
 

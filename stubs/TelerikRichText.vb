@@ -74,15 +74,14 @@ Namespace Telerik.WinControls.RichTextBox.FileFormats.OpenXml.Docx
 
 End Namespace
 
-Namespace Telerik.WinControls.RichTextBox.FileFormats.Xaml
+Namespace Telerik.WinControls.RichTextBox.FileFormats.Html
 
     ''' <summary>
-    ''' Writes a document as a XAML flow document, one Paragraph element for each paragraph.
+    ''' Writes a document as an HTML page, one p element for each paragraph.
     ''' </summary>
-    Public Class XamlFormatProvider
+    Public Class HtmlFormatProvider
         Public Function Export(document As RadDocument) As String
-            Dim ns As XNamespace = "http://schemas.microsoft.com/winfx/2006/xaml/presentation"
-            Return New XElement(ns + "FlowDocument", document.Paragraphs.Select(Function(p) New XElement(ns + "Paragraph", p))).ToString()
+            Return New XElement("html", New XElement("body", document.Paragraphs.Select(Function(p) New XElement("p", p)))).ToString()
         End Function
     End Class
 

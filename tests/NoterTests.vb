@@ -34,8 +34,13 @@ Public Class NoterTests
                    notes.ButtonItem4.RaiseClick()
                    Dim main = Light.My.MyProject.Forms.MainBrowser.WebPages
                    Dim sent = CType(main.SelectedPage.Controls(0), WebKit.WebKitBrowser).DocumentText
-                   Assert.Contains("<Paragraph>First &amp; one</Paragraph>", sent)
-                   Assert.Contains("<Paragraph>Second</Paragraph>", sent)
+                   Assert.Contains("<p>First &amp; one</p>", sent)
+                   Assert.Contains("<p>Second</p>", sent)
+
+                   User.ChooseFile(notes.S, "/proc/notes.docx")
+                   Dim said = User.Answer("Light")
+                   notes.ButtonItem3.RaiseClick()
+                   Assert.NotNull(said())
                End Sub)
         File.Delete(document)
     End Sub

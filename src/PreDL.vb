@@ -19,14 +19,14 @@ Public Class PreDL
         With Downloader
             If txtPreName.Text = "Microsoft Visual C++ Redistributable 2008" Then
                 .Files.Clear()
-                .Files.Add(New NextGen.NGDownloader.FileInfo("http://download.microsoft.com/download/1/1/1/1116b75a-9ec3-481a-a3c8-1777b5381140/vcredist_x86.exe"))
+                .Files.Add(New NextGen.NGDownloader.FileInfo("https://download.microsoft.com/download/1/1/1/1116b75a-9ec3-481a-a3c8-1777b5381140/vcredist_x86.exe"))
                 .SupportsProgress = True
                 .LocalDirectory = My.Computer.FileSystem.SpecialDirectories.Temp & "\Light\Prerequisites\"
 
                 .Start()
             ElseIf txtPreName.Text = "Apple QuickTime" Then
                 .Files.Clear()
-                .Files.Add(New NextGen.NGDownloader.FileInfo("http://appldnld.apple.com/QuickTime/041-9648.20130522.Rftg5/QuickTimeInstaller.exe"))
+                .Files.Add(New NextGen.NGDownloader.FileInfo("https://appldnld.apple.com/QuickTime/041-9648.20130522.Rftg5/QuickTimeInstaller.exe"))
                 .SupportsProgress = True
                 .LocalDirectory = My.Computer.FileSystem.SpecialDirectories.Temp & "\Light\Prerequisites\"
 

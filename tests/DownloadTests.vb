@@ -63,8 +63,8 @@ Public Class DownloadTests
     Private Shared ReadOnly Vendors As New Redirect()
 
     Shared Sub New()
-        WebRequest.RegisterPrefix("http://download.microsoft.com/", Vendors)
-        WebRequest.RegisterPrefix("http://appldnld.apple.com/", Vendors)
+        WebRequest.RegisterPrefix("https://download.microsoft.com/", Vendors)
+        WebRequest.RegisterPrefix("https://appldnld.apple.com/", Vendors)
     End Sub
 
     <Fact>

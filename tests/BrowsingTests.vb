@@ -123,8 +123,10 @@ Public Class BrowsingTests
                        server.Hold = False
                        Dim left = Browser(split.WebPages1)
                        Load(left, a, "Page A")
+                       ' The stopped loads may or may not have reached the server.
+                       Dim asked = server.Requests.Count
                        split.ButtonItem7.RaiseClick()
-                       Ui.WaitFor(Function() server.Requests.Count = 6)
+                       Ui.WaitFor(Function() server.Requests.Count > asked)
                    End Sub)
         End Using
     End Sub

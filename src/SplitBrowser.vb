@@ -580,11 +580,8 @@ Public Class SplitBrowser
 
             End If
             ' PageZoom is rounded to an integer to fit the slider.
-            If sender Is WebPages1 Then
-                SliderItem2.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
-            Else
-                SliderItem1.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
-            End If
+            Dim slider = If(sender Is WebPages1, SliderItem2, SliderItem1)
+            slider.Value = CInt(CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).PageZoom)
         Catch
             txtURL.Text = ""
         End Try

@@ -41,7 +41,7 @@ Public Class PreDL
         RadProgressBar1.Value1 = Math.Round(Downloader.CurrentFilePercentage)
     End Sub
 
-    Private Sub downloader_Completed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Downloader.Completed
+    Private Sub Downloader_Completed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Downloader.Completed
         Try
             If txtPreName.Text = "Microsoft Visual C++ Redistributable 2008" Then
                 Me.Hide()

@@ -449,7 +449,7 @@ Public Class SplitBrowser
     ''' <summary>
     ''' Options opens the Toolbox dialog modally.
     ''' </summary>
-    Private Sub btnToolbox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptions.Click
+    Private Sub btnOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOptions.Click
         Toolbox.ShowDialog()
     End Sub
     ''' <summary>
@@ -468,7 +468,7 @@ Public Class SplitBrowser
     ''' Saves window geometry for the next start. A missing temp folder only raises into the empty
     ''' Catch.
     ''' </summary>
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub SplitBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.WindowState = Me.WindowState
         My.Settings.WindowStartPos = Me.StartPosition
         My.Settings.WindowLocation = Me.Location
@@ -484,7 +484,7 @@ Public Class SplitBrowser
     ''' <summary>
     ''' Hidden while the window copies state from MainBrowser, then shown once ready.
     ''' </summary>
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplitBrowser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Hide()
         Dim fromForm As RadPageViewPage
 
@@ -543,7 +543,7 @@ Public Class SplitBrowser
     ''' Both panes share this handler. Emptying either pane ends the whole application, not just
     ''' this window.
     ''' </summary>
-    Private Sub RadPageView1_PageRemoved(sender As Object, e As RadPageViewEventArgs) Handles WebPages1.PageRemoved, WebPages2.PageRemoved
+    Private Sub WebPages_PageRemoved(sender As Object, e As RadPageViewEventArgs) Handles WebPages1.PageRemoved, WebPages2.PageRemoved
         e.Page.Controls.Remove(e.Page.Controls.Item(0))
         If CType(sender, RadPageView).Pages.Count = 0 Then
             Application.Exit()
@@ -554,7 +554,7 @@ Public Class SplitBrowser
     ''' Both panes share this handler. It rebuilds the caption, address, stop/refresh state and zoom
     ''' from the newly selected browser. The zoom goes to the slider of the pane that changed.
     ''' </summary>
-    Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs) Handles WebPages1.SelectedPageChanged, WebPages2.SelectedPageChanged
+    Private Sub WebPages_SelectedPageChanged(sender As Object, e As EventArgs) Handles WebPages1.SelectedPageChanged, WebPages2.SelectedPageChanged
 
         Try
             If CType(CType(sender, RadPageView).SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText = My.Resources.NGTab Then

@@ -29,7 +29,7 @@ Public Class Toolbox
     ''' <summary>
     ''' Every change is saved, including an empty box.
     ''' </summary>
-    Private Sub RadTextBoxControl2_TextChanged(sender As Object, e As EventArgs) Handles txtHomePage.TextChanged
+    Private Sub txtHomePage_TextChanged(sender As Object, e As EventArgs) Handles txtHomePage.TextChanged
         My.Settings.SHomePage = txtHomePage.Text
     End Sub
     Private Sub uaAndroid_Click(sender As Object, e As EventArgs) Handles uaAndroid.Click

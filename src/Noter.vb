@@ -13,23 +13,19 @@ Imports System.IO
 Public Class Noter
     Private Sub ButtonItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
         With MainBrowser
-            Dim provieder As HtmlFormatProvider = New HtmlFormatProvider()
+            Dim provider As HtmlFormatProvider = New HtmlFormatProvider()
 
             .NewTab()
-            CType(.WebPages.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText = provieder.Export(RadRichTextBox1.Document)
+            CType(.WebPages.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).DocumentText = provider.Export(RadRichTextBox1.Document)
         End With
     End Sub
 
     Private Sub ButtonItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
         Try
-            Dim document As RadDocument = Nothing
             Dim provider As New DocxFormatProvider()
-            Dim dialog As New SaveFileDialog()
-            dialog = S
-            Dim drResult As DialogResult = dialog.ShowDialog()
 
-            If drResult = System.Windows.Forms.DialogResult.OK Then
-                Using output As Stream = dialog.OpenFile()
+            If S.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Using output As Stream = S.OpenFile()
                     provider.Export(RadRichTextBox1.Document, output)
                 End Using
             End If
@@ -40,16 +36,11 @@ Public Class Noter
 
     Private Sub ButtonItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem2.Click
         Try
-            Dim document As RadDocument = Nothing
             Dim provider As New DocxFormatProvider()
-            Dim dialog As New OpenFileDialog()
-            dialog = O
-            Dim drResult As DialogResult = dialog.ShowDialog()
 
-            If drResult = Windows.Forms.DialogResult.OK Then
+            If O.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Using input As FileStream = New FileStream(O.FileName, FileMode.Open, FileAccess.Read)
-                    document = provider.Import(input)
-                    RadRichTextBox1.Document = document
+                    RadRichTextBox1.Document = provider.Import(input)
                 End Using
             End If
         Catch ex As Exception

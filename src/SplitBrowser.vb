@@ -142,7 +142,7 @@ Public Class SplitBrowser
     ''' strip is shown relative to the browser that raised the event.
     ''' </summary>
     Public Sub ContextShow(ByVal sender As Object, ByVal e As WebKit.ShowContextMenuEventArgs)
-        Dim Menu As New ContextMenuStrip
+        Dim Menu As ContextMenuStrip
 
         If e.MenuType = WebKit.ContextMenuType.Image Then
             Menu = CMSImage
@@ -193,7 +193,7 @@ Public Class SplitBrowser
     Private Sub Navigating(ByVal sender As Object, ByVal e As WebKit.WebKitBrowserNavigatingEventArgs)
         ' Reapplied on every navigation, so a changed user agent setting takes effect in existing
         ' tabs.
-        CType(sender, WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+        CType(sender, WebKitBrowser).UserAgent = My.Settings.SUserAgent
         ' An empty address shows the built-in new-tab page instead of navigating.
         If e.Url.AbsoluteUri = "" Then
             CType(sender, WebKit.WebKitBrowser).DocumentText = My.Resources.NGTab
@@ -302,7 +302,7 @@ Public Class SplitBrowser
                 btnRefresh.Image = My.Resources.BtnStop
                 ' The user agent is reapplied so a changed setting applies without opening a new
                 ' tab.
-                CType(WebPages1.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+                CType(WebPages1.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).UserAgent = My.Settings.SUserAgent
                 CType(WebPages1.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).Refresh()
             Else
                 btnRefresh.Text = "Refresh"
@@ -390,7 +390,7 @@ Public Class SplitBrowser
             If btnRefresh.Text = "Refresh" Then
                 btnRefresh.Text = "Stop"
                 btnRefresh.Image = My.Resources.BtnStop
-                CType(WebPages2.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+                CType(WebPages2.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).UserAgent = My.Settings.SUserAgent
                 CType(WebPages2.SelectedPage.Controls.Item(0), WebKit.WebKitBrowser).Refresh()
             Else
                 btnRefresh.Text = "Refresh"
@@ -498,7 +498,7 @@ Public Class SplitBrowser
         ' Index 0 builds the agent from the OS version, e.g. "Mozilla/5.0 (Windows 6.1.7601.65536)
         ' AppleWebKit/…".
         If My.Settings.SUserAgentIndex = 0 Then
-            My.Settings.SUserAgent = "Mozilla/5.0 (Windows " & My.Computer.Info.OSVersion() & ") AppleWebKit/7534.57.2.4 (KHTML, like Gecko) Light/6.1.6572.0 Chrome/27.0"
+            My.Settings.SUserAgent = "Mozilla/5.0 (Windows " & My.Computer.Info.OSVersion & ") AppleWebKit/7534.57.2.4 (KHTML, like Gecko) Light/6.1.6572.0 Chrome/27.0"
 
         End If
         ' Copying the geometry makes the switch appear to happen in place.
@@ -609,7 +609,7 @@ Public Class SplitBrowser
     End Sub
 
     Private Sub RefreshToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
-        CType(CMSNormal.Tag, WebKit.WebKitBrowser).UserAgent() = My.Settings.SUserAgent
+        CType(CMSNormal.Tag, WebKit.WebKitBrowser).UserAgent = My.Settings.SUserAgent
         CType(CMSNormal.Tag, WebKit.WebKitBrowser).Refresh()
     End Sub
 

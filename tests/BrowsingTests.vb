@@ -3,7 +3,7 @@ Imports Telerik.WinControls.UI
 Imports WebKit
 
 ''' <summary>
-''' Jobs 6 to 16: browsing in the split screen, opened from the main window as the user opens it.
+''' Browsing in the split screen, opened from the main window as the user opens it.
 ''' </summary>
 Public Class BrowsingTests
     Private Shared Function Browser(view As RadPageView) As WebKitBrowser

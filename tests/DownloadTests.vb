@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Net
 
 ''' <summary>
-''' Jobs 17 and 23: the Downloader tab and the prerequisite downloader.
+''' The Downloader tab and the prerequisite downloader.
 ''' </summary>
 Public Class DownloadTests
     Private Shared ReadOnly Body As Byte() = Enumerable.Range(0, 300000).Select(Function(i) CByte(i Mod 251)).ToArray()

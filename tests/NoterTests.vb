@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Job 18: the Noter tab.
+''' The Noter tab.
 ''' </summary>
 Public Class NoterTests
     <Fact>

@@ -1,7 +1,7 @@
 Imports Telerik.WinControls.UI
 
 ''' <summary>
-''' Jobs 19 to 22, 24 and 25: the Options dialog.
+''' The Options dialog.
 ''' </summary>
 Public Class OptionsTests
     Private Shared ReadOnly Property Forms As Light.My.MyProject.MyForms

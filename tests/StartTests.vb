@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ''' <summary>
-''' Jobs 1 to 5: the main window, the split screen, the window's geometry, the network and crashes.
+''' The main window, the split screen, the window's geometry, the network and crashes.
 ''' </summary>
 Public Class StartTests
     ' My.Forms belongs to the thread that asks, so it is asked on the forms' thread each time.
